@@ -73,11 +73,11 @@ Public Class RegistrationCodeTextBox
             ' Lower-case letters are accepted because the boxes' CharacterCasing shows them in
             ' upper case. Backspace and tab pass through so the user can edit and move between
             ' segments.
-            Case Chr(65) To Chr(90),       ' Upper Chars
-                    Chr(97) To Chr(122),   ' Lower Chars
-                    Chr(48) To Chr(57),    ' Numeric 
-                    Chr(8),                ' BackSpace character
-                    Chr(9)                 ' Tab character
+            Case "A"c To "Z"c,             ' Upper Chars
+                    "a"c To "z"c,          ' Lower Chars
+                    "0"c To "9"c,          ' Numeric 
+                    ControlChars.Back,     ' BackSpace character
+                    ControlChars.Tab       ' Tab character
                 ' Handle the keypress
                 e.Handled = False
             Case Else
