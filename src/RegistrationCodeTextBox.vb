@@ -98,7 +98,7 @@ Public Class RegistrationCodeTextBox
         ' The last segment passes Nothing, so focus stays there once it is full.
         If Not NextCtl Is Nothing Then
             ' MaxLength caps typed input at four, so a full segment is exactly four characters.
-            If ctl.Text.Length = 4 Then
+            If ctl.Text.Length = ctl.MaxLength Then
                 NextCtl.Focus()
             End If
         End If
